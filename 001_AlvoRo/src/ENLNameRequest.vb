@@ -1,0 +1,18 @@
+Public Class ENLNameRequest
+
+    Private Sub OKButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OKButton.Click
+        ' make sure textbox2 (store number) is entered and only a number
+        If Not IsNumeric(TextBox2.Text) Then
+            ' store field is not numeric so clear it and set focus
+            TextBox2.Text = ""
+            TextBox2.Focus()
+            Exit Sub
+        End If
+        Me.Hide()
+    End Sub
+
+    Private Sub CancelButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TheCancelButton.Click
+        Close()
+    End Sub
+
+End Class
