@@ -151,7 +151,7 @@ Partial Public Class PartLocatorMain
 
         ' Every column click sorts ascending, so clicking the same column twice does not reverse
         ' the order.
-        HistoryListView.Sorting = SortOrder.Ascending
+        HistoryListView.Sorting = System.Windows.Forms.SortOrder.Ascending
         HistoryListView.ListViewItemSorter = New ListViewItemComparer(e.Column)
 
     End Sub
@@ -168,7 +168,7 @@ Partial Public Class PartLocatorMain
         HistoryListView.Items.Clear()
         ' Sorting is turned off before filling so rows keep the query order, newest PartLookupID
         ' first.
-        HistoryListView.Sorting = SortOrder.None
+        HistoryListView.Sorting = System.Windows.Forms.SortOrder.None
 
         If dbCN.State = ConnectionState.Closed Then
             Try
@@ -263,7 +263,7 @@ Partial Public Class PartLocatorMain
 
         EmployeeListView.BeginUpdate()
         EmployeeListView.Items.Clear()
-        EmployeeListView.Sorting = SortOrder.None
+        EmployeeListView.Sorting = System.Windows.Forms.SortOrder.None
         ' Cleared along with the list so reloading never duplicates names in the combo box.
         EmployeeToShow.Items.Clear()
 
@@ -523,10 +523,10 @@ Partial Public Class PartLocatorMain
 
         MessageBox.Show(EmployeeListView.Sorting.ToString)
         ' The direction flips on every click, whichever column is clicked.
-        If EmployeeListView.Sorting = SortOrder.Ascending Then
-            EmployeeListView.Sorting = SortOrder.Descending
+        If EmployeeListView.Sorting = System.Windows.Forms.SortOrder.Ascending Then
+            EmployeeListView.Sorting = System.Windows.Forms.SortOrder.Descending
         Else
-            EmployeeListView.Sorting = SortOrder.Ascending
+            EmployeeListView.Sorting = System.Windows.Forms.SortOrder.Ascending
         End If
         MessageBox.Show(EmployeeListView.Sorting.ToString)
         EmployeeListView.ListViewItemSorter = New ListViewItemComparer(e.Column)

@@ -1,0 +1,90 @@
+'------------------------------------------------------------------------------
+' The user settings that PartLocatorMain binds and Form1_Load reads (My/Settings.settings).
+'------------------------------------------------------------------------------
+Option Strict On
+Option Explicit On
+
+Namespace My
+
+    <Global.System.Configuration.SettingsProvider(GetType(Global.System.Configuration.LocalFileSettingsProvider))> _
+    Partial Friend NotInheritable Class MySettings
+        Inherits Global.System.Configuration.ApplicationSettingsBase
+
+        Private Shared defaultInstance As MySettings = CType(Global.System.Configuration.ApplicationSettingsBase.Synchronized(New MySettings), MySettings)
+
+        Private Shared addedHandler As Boolean
+
+        Private Shared addedHandlerLockObject As New Object
+
+        Private Shared Sub AutoSaveSettings(ByVal sender As Global.System.Object, ByVal e As Global.System.EventArgs)
+            If My.Application.SaveMySettingsOnExit Then
+                My.Settings.Save()
+            End If
+        End Sub
+
+        Public Shared ReadOnly Property [Default]() As MySettings
+            Get
+                If Not addedHandler Then
+                    SyncLock addedHandlerLockObject
+                        If Not addedHandler Then
+                            AddHandler My.Application.Shutdown, AddressOf AutoSaveSettings
+                            addedHandler = True
+                        End If
+                    End SyncLock
+                End If
+                Return defaultInstance
+            End Get
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(), Global.System.Configuration.DefaultSettingValueAttribute("")> _
+        Public Property SQLDBURL() As String
+            Get
+                Return CType(Me("SQLDBURL"), String)
+            End Get
+            Set(ByVal value As String)
+                Me("SQLDBURL") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(), Global.System.Configuration.DefaultSettingValueAttribute("0")> _
+        Public Property EmployeeID() As String
+            Get
+                Return CType(Me("EmployeeID"), String)
+            End Get
+            Set(ByVal value As String)
+                Me("EmployeeID") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(), Global.System.Configuration.DefaultSettingValueAttribute("1")> _
+        Public Property StoreNumber() As String
+            Get
+                Return CType(Me("StoreNumber"), String)
+            End Get
+            Set(ByVal value As String)
+                Me("StoreNumber") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(), Global.System.Configuration.DefaultSettingValueAttribute("False")> _
+        Public Property DoLocateImmideatly() As Boolean
+            Get
+                Return CType(Me("DoLocateImmideatly"), Boolean)
+            End Get
+            Set(ByVal value As Boolean)
+                Me("DoLocateImmideatly") = value
+            End Set
+        End Property
+    End Class
+
+    <Global.Microsoft.VisualBasic.HideModuleNameAttribute()> _
+    Friend Module MySettingsProperty
+
+        <Global.System.ComponentModel.Design.HelpKeywordAttribute("My.Settings")> _
+        Friend ReadOnly Property Settings() As Global.AlvoRo.My.MySettings
+            Get
+                Return Global.AlvoRo.My.MySettings.Default
+            End Get
+        End Property
+    End Module
+End Namespace
