@@ -1,4 +1,4 @@
-Module Updater
+Public Module Updater
 
     ''' <summary>
     ''' Compares the installed program's file version with the server's version given as the first
