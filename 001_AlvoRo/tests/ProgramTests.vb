@@ -74,11 +74,11 @@ Public Class ProgramTests
                 Dim form = Ui.Main()
                 Answer("OK")
                 form.IPOfSQLServer.Text = "localhost,1"
-                form.VerifyConnection.PerformClick()
+                Click(form, "VerifyConnection")
                 Assert.StartsWith(" ERROR: Unable to connect", form.StatusBar.Text)
                 Assert.Equal({"Error In Database Open"}, DialogsSeen)
                 form.IPOfSQLServer.Text = "127.0.0.1"
-                form.VerifyConnection.PerformClick()
+                Click(form, "VerifyConnection")
                 Assert.Equal(" Finished Loading Employees", form.StatusBar.Text)
             End Sub)
     End Sub
@@ -98,15 +98,11 @@ Public Class ProgramTests
     <Fact>
     Public Sub ClipboardLookupSavesTheCaptureAndParsesIt()
         Run(Sub()
-                Dim form = Ui.Main()
-                form.Close()
-                Clipboard.SetText(String.Join(vbCrLf, {"AlvoRo", "", "98", "ACCORD", "ENG", "", "123"}))
-                Global.AlvoRo.My.MyProject.Forms.PartLocatorMain.LoadFromClipboard = True
-                form = Ui.Main()
+                Dim form = Ui.Main(String.Join(vbCrLf, {"AlvoRo", "", "98", "ACCORD", "ENG", "", "123"}))
                 Assert.Equal("200-00123", form.DisplayInventoryNumber.Text)
                 Assert.Equal("1998", form.DisplayModelYear.Text)
                 Assert.Equal({"ACMEAUTO"}, Column(form.ExchangeListBox, form.ExLVENLName))
-                form.LoadFromClipboard = False
+                form.Close()
             End Sub)
     End Sub
 

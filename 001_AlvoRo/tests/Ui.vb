@@ -44,6 +44,7 @@ Public Module Ui
     ''' <summary>Queues the answers for the next dialogs: text for a text box, or a button's text.</summary>
     Public Sub Answer(ParamArray texts() As String)
         SyncLock Answers
+            Answers.Clear()
             For Each t In texts
                 Answers.Enqueue(t)
             Next
@@ -77,14 +78,23 @@ Public Module Ui
         Return parent.Controls.Cast(Of Control).SelectMany(Function(c) {c}.Concat(AllControls(c)))
     End Function
 
-    ''' <summary>Starts the program as My.Application does, connected to the stand-in.</summary>
-    Public Function Main() As PartLocatorMain
-        If Global.AlvoRo.My.MyProject.Forms.PartLocatorMain.Visible Then Return Global.AlvoRo.My.MyProject.Forms.PartLocatorMain
+    ''' <summary>Starts the program as My.Application does, connected to the stand-in; with a
+    ''' clipboard text it starts anew as /CLIPBOARD does.</summary>
+    Public Function Main(Optional ByVal clipboardText As String = Nothing, Optional ByVal locateImmediately As Boolean = False) As PartLocatorMain
+        Dim forms = Global.AlvoRo.My.MyProject.Forms
+        If forms.PartLocatorMain.Visible AndAlso clipboardText Is Nothing Then Return forms.PartLocatorMain
+        forms.PartLocatorMain.Close()
+        forms.Form1.Dispose()
         Global.AlvoRo.My.MySettings.Default.SQLDBURL = "127.0.0.1"
         Global.AlvoRo.My.MySettings.Default.EmployeeID = "1"
+        Global.AlvoRo.My.MySettings.Default.DoLocateImmideatly = locateImmediately
+        If clipboardText IsNot Nothing Then
+            Clipboard.SetText(clipboardText)
+            forms.PartLocatorMain.LoadFromClipboard = True
+        End If
+        forms.Form1.Show()
         Global.AlvoRo.My.MySettings.Default.DoLocateImmideatly = False
-        Global.AlvoRo.My.MyProject.Forms.Form1.Show()
-        Return Global.AlvoRo.My.MyProject.Forms.PartLocatorMain
+        Return forms.PartLocatorMain
     End Function
 
     ''' <summary>Calls a handler or method of the form by name.</summary>
@@ -108,8 +118,14 @@ Public Module Ui
         File.WriteAllLines(Path.Combine(DataFolder, "ScreenCapture.txt"), screen)
         form.ExchangePerformed = False
         [Call](form, "ParseCheckmateScreenData")
+        If form.IsDisposed Then Return
         form.SelectDRASARIOExchange.Checked = False
         form.SelectDRASARIOExchange.Checked = True
+    End Sub
+
+    ''' <summary>Clicks a button or menu item of the form through its Click handler.</summary>
+    Public Sub Click(ByVal form As PartLocatorMain, ByVal name As String)
+        [Call](form, name & "_Click", Nothing, EventArgs.Empty)
     End Sub
 
     Public Function Scalar(ByVal sql As String) As Object
