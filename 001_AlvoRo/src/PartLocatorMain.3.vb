@@ -251,6 +251,8 @@ Partial Public Class PartLocatorMain
         ' Write Response To XML File
         File.WriteLine(readstream.ReadToEnd)
         File.Close()
+        ' Closing the response frees its connection for the next locate.
+        post.Close()
         UpdateStatusBar("Received XML Response File from DRASARIO Locate Server for Inventory Number: " & Me.DisplayInventoryNumber.Text)
 
         'Get Response Reader and Get Response File Type

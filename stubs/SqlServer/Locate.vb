@@ -17,30 +17,40 @@ Public Class LocateServer
     End Sub
 
     Public Sub Run()
-        Dim listener As New HttpListener With {.AuthenticationSchemes = AuthenticationSchemes.Basic, .Realm = "DRASARIO"}
+        Dim listener As New HttpListener
         listener.Prefixes.Add(Prefix)
         listener.Start()
         Do
             Dim context = listener.GetContext()
-            Dim identity = TryCast(context.User?.Identity, HttpListenerBasicIdentity)
-            Dim reply As String
-            If identity Is Nothing Then
-                context.Response.StatusCode = 401
-                context.Response.AddHeader("WWW-Authenticate", "Basic realm=""DRASARIO""")
-                context.Response.Close()
-                Continue Do
-            ElseIf identity.Name <> User OrElse identity.Password <> Password Then
-                reply = Failure("Invalid user name or password")
-            Else
-                Using reader As New IO.StreamReader(context.Request.InputStream, Encoding.ASCII)
-                    reply = Answer(reader.ReadToEnd())
-                End Using
-            End If
-            Dim bytes = Encoding.ASCII.GetBytes("<?xml version=""1.0""?>" & vbCrLf & reply & vbCrLf)
-            context.Response.ContentType = "text/xml"
-            context.Response.OutputStream.Write(bytes, 0, bytes.Length)
-            context.Response.Close()
+            Threading.ThreadPool.QueueUserWorkItem(Sub() Serve(context))
         Loop
+    End Sub
+
+    ''' <summary>A request without Basic credentials gets the challenge; wrong ones get an Error message.</summary>
+    Private Sub Serve(ByVal context As HttpListenerContext)
+        Dim body As String
+        Using reader As New IO.StreamReader(context.Request.InputStream, Encoding.ASCII)
+            body = reader.ReadToEnd()
+        End Using
+        Dim authorization = If(context.Request.Headers("Authorization"), "")
+
+        If Not authorization.StartsWith("Basic ") Then
+            context.Response.StatusCode = 401
+            context.Response.AddHeader("WWW-Authenticate", "Basic realm=""DRASARIO""")
+            context.Response.Close()
+            Return
+        End If
+        Dim reply As String
+        If Encoding.UTF8.GetString(Convert.FromBase64String(authorization.Substring(6))) <> User & ":" & Password Then
+            reply = Failure("Invalid user name or password")
+        Else
+            reply = Answer(body)
+        End If
+        Dim bytes = Encoding.ASCII.GetBytes("<?xml version=""1.0""?>" & vbCrLf & reply & vbCrLf)
+        context.Response.ContentType = "text/xml"
+        context.Response.ContentLength64 = bytes.Length
+        context.Response.OutputStream.Write(bytes, 0, bytes.Length)
+        context.Response.Close()
     End Sub
 
     Private Shared Function Failure(ByVal description As String) As String
