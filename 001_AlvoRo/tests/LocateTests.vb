@@ -46,6 +46,9 @@ Public Class LocateTests
                 Assert.Equal({"ACMEAUTO"}, located.Select(Function(i) i.SubItems(form.ExLVENLName.Index).Text).Distinct())
                 Assert.True(form.LGPerformed.Checked)
                 Assert.False(form.GeoPanel.Visible)
+                Click(form, "DoLG")
+                Click(form, "CancelGeoLookup")
+                Assert.False(form.GeoPanel.Visible)
             End Sub)
     End Sub
 
@@ -104,7 +107,10 @@ Public Class LocateTests
                 Assert.Equal("Locate History Report", preview.Viewer1.Document.Name)
 
                 Dim pdf = Path.Combine(Path.GetTempPath(), "history.pdf")
-                preview.PdfExport1.Export(preview.Viewer1.Document, pdf)
+                File.Delete(pdf)
+                Answer(pdf, "OK")
+                [Call](preview, "SaveAsPDFToolStripMenuItem_Click", Nothing, EventArgs.Empty)
+                Assert.Equal(2, DialogsSeen.Count)
                 Dim content = File.ReadAllText(pdf)
                 Assert.StartsWith("%PDF-1.4", content)
                 Assert.Contains("(Pat Miller) Tj", content)

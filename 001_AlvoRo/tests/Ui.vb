@@ -60,7 +60,7 @@ Public Module Ui
                 If Answers.Count > 0 Then reply = Answers.Dequeue()
             End SyncLock
             DialogsSeen.Add(f.Text)
-            Dim boxes = AllControls(f).OfType(Of TextBox).ToList()
+            Dim boxes = AllControls(f).Where(Function(c) TypeOf c Is TextBox OrElse TypeOf c Is ComboBox AndAlso CType(c, ComboBox).DropDownStyle <> ComboBoxStyle.DropDownList).ToList()
             Dim buttons = AllControls(f).OfType(Of Button).ToList()
             Dim button = buttons.FirstOrDefault(Function(b) b.Text.Replace("&", "") = reply)
             If button Is Nothing AndAlso boxes.Count > 0 Then
