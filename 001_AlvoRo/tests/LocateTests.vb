@@ -20,15 +20,10 @@ Public Class LocateTests
                 Assert.Contains("$0.00", rows.Select(Function(i) i.SubItems(form.ExLVRetailPrice.Index).Text))
                 Assert.True(form.LAPerformed.Checked)
                 Assert.Equal("A", TypeOfLocate(form).Trim())
-                SelectRow(form, "NORTHPART")
+                SelectRow(form.ExchangeListBox, form.ExLVENLName, "NORTHPART")
                 form.SelectPartDetail.Checked = True
                 Assert.Equal("N-310", form.PartDetailStockNumber.Text)
             End Sub)
-    End Sub
-
-    Private Shared Sub SelectRow(ByVal form As PartLocatorMain, ByVal yard As String)
-        form.ExchangeListBox.SelectedItems.Clear()
-        form.ExchangeListBox.Items.Cast(Of ListViewItem).First(Function(i) i.SubItems(form.ExLVENLName.Index).Text = yard).Selected = True
     End Sub
 
     <Fact>

@@ -44,6 +44,21 @@ Public Class ProgramTests
     End Sub
 
     <Fact>
+    Public Sub SavedSettingsKeepTheValuesThatWereNotChanged()
+        Dim program = Path.GetFileName(Reflection.Assembly.GetEntryAssembly().Location) & "_"
+        For Each config In Directory.GetFiles(Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData), "user.config", SearchOption.AllDirectories).Where(Function(f) f.Contains(program))
+            File.Delete(config)
+        Next
+        Dim settings As New Global.AlvoRo.My.MySettings
+        settings.SQLDBURL = "127.0.0.1"
+        settings.Save()
+        Dim saved As New Global.AlvoRo.My.MySettings
+        Assert.Equal("127.0.0.1", saved.SQLDBURL)
+        Assert.Equal("1", saved.StoreNumber)
+        Assert.Equal("1", saved.EmployeeID)
+    End Sub
+
+    <Fact>
     Public Sub CtrlAltShiftDInTheServerBoxShowsForm1()
         Run(Sub()
                 Dim form = Ui.Main()

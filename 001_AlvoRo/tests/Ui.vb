@@ -128,6 +128,13 @@ Public Module Ui
         [Call](form, name & "_Click", Nothing, EventArgs.Empty)
     End Sub
 
+    Public Function SelectRow(ByVal list As ListView, ByVal header As ColumnHeader, ByVal text As String) As ListViewItem
+        list.SelectedItems.Clear()
+        Dim item = list.Items.Cast(Of ListViewItem).First(Function(i) i.SubItems(header.Index).Text = text)
+        item.Selected = True
+        Return item
+    End Function
+
     Public Function Scalar(ByVal sql As String) As Object
         Using cn As New SqlConnection(Connection)
             cn.Open()

@@ -1,13 +1,6 @@
 ''' <summary>Part and yard details, history and employees.</summary>
 Public Class ViewTests
 
-    Private Shared Function SelectRow(ByVal list As ListView, ByVal header As ColumnHeader, ByVal text As String) As ListViewItem
-        list.SelectedItems.Clear()
-        Dim item = list.Items.Cast(Of ListViewItem).First(Function(i) i.SubItems(header.Index).Text = text)
-        item.Selected = True
-        Return item
-    End Function
-
     <Fact>
     Public Sub PartDetailShowsTheSelectedExchangeRow()
         Run(Sub()
