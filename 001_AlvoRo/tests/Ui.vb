@@ -19,8 +19,7 @@ Public Module Ui
             Dim ready As New ManualResetEvent(False)
             Dim t As New Thread(Sub()
                                     Host = New Control
-                                    Host.CreateControl()
-                                    Dim h = Host.Handle
+                                    Dim handle = Host.Handle ' Invoke needs the handle
                                     Dim timer As New Windows.Forms.Timer With {.Interval = 100, .Enabled = True}
                                     AddHandler timer.Tick, AddressOf AnswerDialog
                                     ready.Set()

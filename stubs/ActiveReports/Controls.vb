@@ -23,13 +23,11 @@ Namespace DataDynamics.ActiveReports
 
     Public Enum SummaryRunning
         None
-        Group
         All
     End Enum
 
     Public Enum FieldTypeEnum
         None
-        [String]
         [Double]
     End Enum
 
@@ -45,7 +43,6 @@ Namespace DataDynamics.ActiveReports
         Public Property Top As Single
         Public Property Width As Single
         Public Property Height As Single
-        Public Property Tag As Object
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
         End Sub
         Public Sub EndInit() Implements ISupportInitialize.EndInit
@@ -163,12 +160,9 @@ Namespace DataDynamics.ActiveReports.DataSources
 End Namespace
 
 Namespace DDCssLib
+    ''' <summary>A named style; the controls' own Style is what the stand-in renders.</summary>
     Public Class StyleSheetRule
-        Public ReadOnly Property Rule As String
-        Public ReadOnly Property Name As String
         Public Sub New(ByVal rule As String, ByVal name As String, Optional ByVal parent As String = "")
-            Me.Rule = rule
-            Me.Name = name
         End Sub
     End Class
 End Namespace

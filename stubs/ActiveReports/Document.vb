@@ -4,7 +4,6 @@ Namespace DataDynamics.ActiveReports.Document
     Public Enum PageOrientation
         [Default]
         Portrait
-        Landscape
     End Enum
 
     ''' <summary>A text or a line on a page; positions and sizes in inches from the top left.</summary>

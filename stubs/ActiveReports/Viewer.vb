@@ -7,7 +7,6 @@ Namespace DataDynamics.ActiveReports.Viewer
 
     Public Enum ViewType
         Normal
-        Multipage
     End Enum
 
     Public Class ReportViewerSettings

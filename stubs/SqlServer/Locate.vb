@@ -33,7 +33,6 @@ Public Class LocateServer
             body = reader.ReadToEnd()
         End Using
         Dim authorization = If(context.Request.Headers("Authorization"), "")
-
         If Not authorization.StartsWith("Basic ") Then
             context.Response.StatusCode = 401
             context.Response.AddHeader("WWW-Authenticate", "Basic realm=""DRASARIO""")

@@ -1,13 +1,11 @@
 ' Stand-in for the yard's SQL Server, the support server and the DRASARIO locate server, started
-' together: SqlServerStandIn [repository root] [folder for the databases].
+' together: SqlServerStandIn <repository root> <folder for the databases>.
 Imports System.IO
 
 Module Program
 
     Sub Main(ByVal args() As String)
-        Dim root = If(args.Length > 0, args(0), ".")
-        Dim dataFolder = If(args.Length > 1, args(1), Path.Combine(Path.GetTempPath(), "alvoro-standin"))
-        Directory.CreateDirectory(dataFolder)
+        Dim root = args(0), dataFolder = args(1)
         Dim stubData = Path.Combine(root, "stubs", "data")
 
         Dim drasario As New TdsServer(1433, "DRASARIO", "DrasarioProgram", "<password>", Path.Combine(dataFolder, "drasario.db"))
