@@ -368,7 +368,7 @@ Partial Public Class PartLocatorMain
     Private Sub ExchangeListBox_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles ExchangeListBox.DoubleClick
 
         If ExchangeListBox.SelectedIndices.Count = 1 Then
-            SelectPartDetail.Select()
+            SelectPartDetail.Checked = True
         End If
 
     End Sub
@@ -376,7 +376,7 @@ Partial Public Class PartLocatorMain
     Private Sub showPartDetail_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles showPartDetail.Click
 
         If ExchangeListBox.SelectedIndices.Count = 1 Then
-            SelectPartDetail.Select()
+            SelectPartDetail.Checked = True
         End If
 
     End Sub
@@ -384,7 +384,7 @@ Partial Public Class PartLocatorMain
     Private Sub showYardDetail_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles showYardDetail.Click
 
         If ExchangeListBox.SelectedIndices.Count = 1 Then
-            SelectYardDetail.Select()
+            SelectYardDetail.Checked = True
         End If
 
     End Sub
@@ -428,7 +428,7 @@ Partial Public Class PartLocatorMain
             LoadLocateData()
         End If
 
-        SelectDRASARIOExchange.Select()
+        SelectDRASARIOExchange.Checked = True
 
     End Sub
 

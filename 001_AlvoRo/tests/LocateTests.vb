@@ -21,7 +21,8 @@ Public Class LocateTests
                 Assert.True(form.LAPerformed.Checked)
                 Assert.Equal("A", TypeOfLocate(form).Trim())
                 SelectRow(form.ExchangeListBox, form.ExLVENLName, "NORTHPART")
-                form.SelectPartDetail.Checked = True
+                Click(form, "showPartDetail")
+                Assert.True(form.SelectPartDetail.Checked)
                 Assert.Equal("N-310", form.PartDetailStockNumber.Text)
             End Sub)
     End Sub

@@ -7,7 +7,8 @@ Public Class ViewTests
                 Dim form = Ui.Main()
                 Lookup(form, ProgramTests.CamryScreen)
                 SelectRow(form.ExchangeListBox, form.ExLVENLName, "BIGSALVAG")
-                form.SelectPartDetail.Checked = True
+                [Call](form, "ExchangeListBox_DoubleClick", form.ExchangeListBox, EventArgs.Empty)
+                Assert.True(form.SelectPartDetail.Checked)
                 Assert.Equal("4T1BE32K03U000002", form.PartDetailVIN.Text)
                 Assert.Equal("400-12345", form.PartDetailInventoryNumber.Text)
                 Assert.Equal("T-2002", form.PartDetailStockNumber.Text)
@@ -20,7 +21,8 @@ Public Class ViewTests
                 Dim form = Ui.Main()
                 Lookup(form, ProgramTests.CamryScreen)
                 SelectRow(form.ExchangeListBox, form.ExLVENLName, "ACMEAUTO")
-                form.SelectYardDetail.Checked = True
+                Click(form, "showYardDetail")
+                Assert.True(form.SelectYardDetail.Checked)
                 Assert.Equal("Acme Auto Recyclers", form.YardDetailsYardName.Text)
                 Assert.Equal("Billing" & vbCrLf & "55 Yard Rd" & vbCrLf & "Suite 4" & vbCrLf & "Columbus, OH 43004" & vbCrLf & "USA", form.BillToAddress.Text)
                 Assert.True(form.YardDetailsIsPORequired.Checked)
@@ -55,6 +57,7 @@ Public Class ViewTests
                 Assert.All(Column(form.HistoryListView, form.hlvEmployeeName), Sub(n) Assert.Equal("Pat Miller", n))
                 SelectRow(form.HistoryListView, form.hlvInventoryNumber, "200-00123")
                 [Call](form, "HistoryListView_DoubleClick", form.HistoryListView, EventArgs.Empty)
+                Assert.True(form.SelectDRASARIOExchange.Checked)
                 Assert.Equal("200-00123", form.DisplayInventoryNumber.Text)
                 Assert.Equal({"ACMEAUTO"}, Column(form.ExchangeListBox, form.ExLVENLName))
                 form.EmployeeToShow.SelectedItem = "Sam Ortiz"
