@@ -36,7 +36,7 @@
         '
         'OKButton
         '
-        Me.OKButton.DialogResult = System.Windows.Forms.DialogResult.OK
+        Me.OKButton.DialogResult = System.Windows.Forms.DialogResult.None
         Me.OKButton.FlatStyle = System.Windows.Forms.FlatStyle.System
         Me.OKButton.Location = New System.Drawing.Point(144, 88)
         Me.OKButton.Name = "OKButton"

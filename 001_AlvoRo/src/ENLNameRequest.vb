@@ -3,11 +3,13 @@ Public Class ENLNameRequest
     Private Sub OKButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OKButton.Click
         ' make sure textbox2 (store number) is entered and only a number
         If Not IsNumeric(TextBox2.Text) Then
-            ' store field is not numeric so clear it and set focus
+            ' store field is not numeric so clear it, set focus and keep the dialog open
             TextBox2.Text = ""
             TextBox2.Focus()
             Exit Sub
         End If
+        ' Only a numeric store number closes the dialog with OK.
+        Me.DialogResult = Windows.Forms.DialogResult.OK
         Me.Hide()
     End Sub
 

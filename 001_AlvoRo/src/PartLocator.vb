@@ -91,10 +91,10 @@ Partial Public Class PartLocatorMain
             ' This clears the previous row's values so nothing carries over into a column that
             ' isn't set below.
             Array.Clear(Values, 0, GeoLookupListView.Columns.Count)
-            ' A NULL in any of these three columns makes CStr throw InvalidCastException.
-            Values(gllvStateAbvr.Index) = CStr(dbDR("StateOrProvince"))
-            Values(gllvRegion.Index) = CStr(dbDR("RegionDescription"))
-            Values(gllvPostalCode.Index) = CStr(dbDR("PostalCode"))
+            ' Concatenating with "" turns a NULL in any of these three columns into an empty string.
+            Values(gllvStateAbvr.Index) = "" & dbDR("StateOrProvince")
+            Values(gllvRegion.Index) = "" & dbDR("RegionDescription")
+            Values(gllvPostalCode.Index) = "" & dbDR("PostalCode")
             ' A new item is needed for each row. Adding the same ListViewItem instance to the list
             ' twice raises ArgumentException.
             lvDataItem = New ListViewItem(Values)
@@ -142,9 +142,10 @@ Partial Public Class PartLocatorMain
     Private Sub VerifyConnection_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles VerifyConnection.Click
         Try
             UpdateStatusBar("Connecting to database: " & Me.IPOfSQLServer.Text)
-            ' Each click builds a new connection from the typed server and replaces dbCN. The dbCM
-            ' created below is bound to this new connection.
-            dbCN = New SqlConnection("data source=" & Me.IPOfSQLServer.Text & ";initial catalog=DRASARIO;password=<password>;persist security info=True;user id=DrasarioProgram;packet size=4096")
+            ' Each click closes dbCN and replaces it with a new connection to the typed server, as
+            ' the account in the settings. The dbCM created below is bound to this new connection.
+            dbCN.Close()
+            dbCN = New SqlConnection("data source=" & Me.IPOfSQLServer.Text & ";initial catalog=DRASARIO;password=" & My.Settings.DRASARIOPassword & ";persist security info=True;user id=" & My.Settings.DRASARIOUserID & ";packet size=4096")
             dbCN.Open()
             UpdateStatusBar("Connected to database")
             dbCM = New SqlCommand("", dbCN)
@@ -178,11 +179,14 @@ Partial Public Class PartLocatorMain
         Dim datENLReq As New ENLNameRequest
         datResp = datENLReq.ShowDialog()
         ' Cancel leaves the yard fields and the loaded record unchanged.
-        If datResp = Windows.Forms.DialogResult.Cancel Then Exit Sub
-        ' Both values are read before Close.
+        If datResp = Windows.Forms.DialogResult.Cancel Then
+            datENLReq.Dispose()
+            Exit Sub
+        End If
+        ' Both values are read before the dialog is disposed.
         YardDetailENLName.Text = datENLReq.TextBox1.Text
         YardDetailStoreNumber.Text = datENLReq.TextBox2.Text
-        datENLReq.Close()
+        datENLReq.Dispose()
         FinishLoadingENLRecord()
         datENLReq = Nothing
     End Sub

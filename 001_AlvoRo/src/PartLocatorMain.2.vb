@@ -185,7 +185,7 @@ Partial Public Class PartLocatorMain
                 CMPartCode = ScreenLine(1).Substring(18, 3)
                 ModelCode = ScreenLine(0).Substring(18, 6)
                 ModelYear = ScreenLine(0).Substring(69, 4)
-                If ScreenLine(2).Length > 90 Then
+                If ScreenLine(2).Length > 80 Then
                     ScreenLine(2) = ScreenLine(2).Substring(0, 80)
                 End If
                 ICNumber = Microsoft.VisualBasic.Right(ScreenLine(2), 10).Trim
@@ -216,7 +216,7 @@ Partial Public Class PartLocatorMain
                 ' The interchange number runs from column 60 to two characters before "List". With
                 ' "List" at column 70 it is the nine characters at 60 to 68.
                 ICNumber = ScreenLine(11).Substring(60, ScreenLine(11).IndexOf("List") - 61)
-                ModelYear = ScreenLine(2).Substring(71, 2)
+                ModelYear = Mid(ScreenLine(2), 72, 2)
                 ModelYear = Microsoft.VisualBasic.Right(ScreenLine(2).TrimEnd(), 2)
                 i = ScreenLine(11).IndexOf("LH", 18)
                 If i > -1 Then

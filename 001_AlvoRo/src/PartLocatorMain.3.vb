@@ -46,7 +46,7 @@ Partial Public Class PartLocatorMain
             Hide()
             If MastersDRASARIOName <> "" Then
                 UpdateStatusBar("Connecting To Support Database Server")
-                Dim SupportCN As New SqlConnection("packet size=4096;user id=SUPPORT_USER;data source=support.partsvendor.example,3341;persist security info=True;initial catalog=SupportCatalog;password=SUPPORT_PASSWORD")
+                Dim SupportCN As New SqlConnection(My.Settings.SupportConnectionString)
                 SupportCN.Open()
                 UpdateStatusBar("Connected to Support Database Server.  Looking Up Master PC Address")
                 Dim SupportCM As New SqlCommand("GetServerNameByDRASARIOName", SupportCN) With {.CommandType = CommandType.StoredProcedure}
@@ -56,6 +56,7 @@ Partial Public Class PartLocatorMain
                 ' @ServerName is an output parameter, read after the procedure runs.
                 SupportCM.ExecuteNonQuery()
                 Me.IPOfSQLServer.Text = SupportCM.Parameters("@ServerName").Value
+                SupportCN.Close()
                 ' Saving the address means this prompt only appears while SQLDBURL is empty.
                 My.Settings.SQLDBURL = SupportCM.Parameters("@ServerName").Value
                 My.Settings.Save()
@@ -176,14 +177,14 @@ Partial Public Class PartLocatorMain
 
         Dim RequestXml As String = "<?xml version=" & Chr(34) & "1.0" & Chr(34) & "?>" & vbCrLf
         RequestXml = RequestXml & "<Message Type=" & Chr(34) & "Locate" & Chr(34) & " Date=" & Chr(34) & Format(Now, "MM/dd/yyyy") & Chr(34) & ">" & vbCrLf
-        RequestXml = RequestXml & "<Origin>" & ENLName.Text & "</Origin>" & vbCrLf
+        RequestXml = RequestXml & "<Origin>" & System.Security.SecurityElement.Escape(ENLName.Text) & "</Origin>" & vbCrLf
         RequestXml = RequestXml & "<Carline>" & vbCrLf
-        RequestXml = RequestXml & "<Name>" & DisplayModelCode.Text & "</Name>" & vbCrLf
-        RequestXml = RequestXml & "<Year>" & DisplayModelYear.Text & "</Year>" & vbCrLf
+        RequestXml = RequestXml & "<Name>" & System.Security.SecurityElement.Escape(DisplayModelCode.Text) & "</Name>" & vbCrLf
+        RequestXml = RequestXml & "<Year>" & System.Security.SecurityElement.Escape(DisplayModelYear.Text) & "</Year>" & vbCrLf
         RequestXml = RequestXml & "</Carline>" & vbCrLf
-        RequestXml = RequestXml & "<Store>" & StoreNumber.Text & "</Store>" & vbCrLf
-        RequestXml = RequestXml & "<InventoryNumber>" & DisplayInventoryNumber.Text & "</InventoryNumber>" & vbCrLf
-        RequestXml = RequestXml & "<PostalCode>" & PostalCode & "</PostalCode>" & vbCrLf
+        RequestXml = RequestXml & "<Store>" & System.Security.SecurityElement.Escape(StoreNumber.Text) & "</Store>" & vbCrLf
+        RequestXml = RequestXml & "<InventoryNumber>" & System.Security.SecurityElement.Escape(DisplayInventoryNumber.Text) & "</InventoryNumber>" & vbCrLf
+        RequestXml = RequestXml & "<PostalCode>" & System.Security.SecurityElement.Escape(PostalCode) & "</PostalCode>" & vbCrLf
         RequestXml = RequestXml & "<GeoCode>0</GeoCode>" & vbCrLf
         RequestXml = RequestXml & "<SearchMethod>" & LocateType & "</SearchMethod>" & vbCrLf
         RequestXml = RequestXml & "</Message>" & vbCrLf
@@ -234,6 +235,7 @@ Partial Public Class PartLocatorMain
 
         ' Write the data 
         ObjStream.Write(ByteSourceText, 0, ByteSourceText.Length)
+        ObjStream.Close()
 
         ' Send Request To DRASARIO And Set Receiver
         UpdateStatusBar("Receiving XML Response File from DRASARIO Locate Server for Inventory Number: " & Me.DisplayInventoryNumber.Text)
@@ -301,6 +303,7 @@ Partial Public Class PartLocatorMain
                 dbCN.Open()
             Catch myerror As SqlException
                 MessageBox.Show(myerror.Message, "Error In Database Open", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
+                Me.Cursor = Cursors.Default
                 Exit Sub
             End Try
         End If

@@ -175,6 +175,8 @@ Partial Public Class PartLocatorMain
                 dbCN.Open()
             Catch ex As SqlException
                 MessageBox.Show(ex.Message, "Error In Database Open", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
+                HistoryListView.EndUpdate()
+                Cursor.Current = Cursors.Default
                 Exit Sub 'Cannot enter data
             End Try
         End If
@@ -223,7 +225,8 @@ Partial Public Class PartLocatorMain
             rowitems(hlvModelYear.Index) = dbDR("ModelYear")
             rowitems(hlvModelCode.Index) = dbDR("ModelCode")
             rowitems(hlvTypeOfLocate.Index) = dbDR("TypeOfLocate")
-            rowitems(hlvEmployeeName.Index) = dbDR("EmployeeName")
+            ' A lookup whose employee no longer exists has no name: it shows as blank.
+            rowitems(hlvEmployeeName.Index) = "" & dbDR("EmployeeName")
 
             lvi = New ListViewItem(rowitems)
             HistoryListView.Items.Add(lvi)
@@ -272,6 +275,8 @@ Partial Public Class PartLocatorMain
                 dbCN.Open()
             Catch ex As SqlException
                 MessageBox.Show(ex.Message, "Error In Database Open", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
+                EmployeeListView.EndUpdate()
+                Cursor.Current = Cursors.Default
                 Exit Sub 'Cannot enter data
             End Try
         End If
@@ -330,6 +335,8 @@ Partial Public Class PartLocatorMain
                 dbCN.Open()
             Catch ex As SqlException
                 MessageBox.Show(ex.Message, "Error In Database Open", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
+                GeoStateListBox.EndUpdate()
+                Cursor.Current = Cursors.Default
                 Exit Sub 'Cannot enter data
             End Try
         End If
@@ -521,14 +528,14 @@ Partial Public Class PartLocatorMain
     Private Sub EmployeeListView_ColumnClick(ByVal sender As Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs) Handles EmployeeListView.ColumnClick
         Dim i As Integer
 
-        MessageBox.Show(EmployeeListView.Sorting.ToString)
+        Debug.WriteLine(EmployeeListView.Sorting.ToString)
         ' The direction flips on every click, whichever column is clicked.
         If EmployeeListView.Sorting = System.Windows.Forms.SortOrder.Ascending Then
             EmployeeListView.Sorting = System.Windows.Forms.SortOrder.Descending
         Else
             EmployeeListView.Sorting = System.Windows.Forms.SortOrder.Ascending
         End If
-        MessageBox.Show(EmployeeListView.Sorting.ToString)
+        Debug.WriteLine(EmployeeListView.Sorting.ToString)
         EmployeeListView.ListViewItemSorter = New ListViewItemComparer(e.Column)
         ' Restriped because the new sorter has just reordered the rows.
         For i = 0 To EmployeeListView.Items.Count - 1

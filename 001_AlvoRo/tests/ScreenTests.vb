@@ -22,6 +22,7 @@ Public Class ScreenTests
                 {"Tot_Sale", Screen(1, 6, "TRA", 1, 47, "12345", 1, 68, "L", 3, 0, "Tot_Sale"), "400-12345L", "0"},
                 {"Interchange #", Screen(0, 0, "Interchange #:", 0, 16, "123", 1, 2, "Part: ENG Model: ACCORD Yr: 98"), "200-00123", "1998"},
                 {"Enter Parts", Screen(0, 34, "Enter Parts", 2, 7, "TRA", 2, 78, "04", 11, 20, "LH", 11, 60, "12345", 11, 70, "List"), "400-12345L", "2004"},
+                {"Enter Parts, short part line", Screen(0, 34, "Enter Parts", 2, 7, "TRA", 2, 60, "04", 11, 60, "12345", 11, 70, "List").Select(Function(l, n) If(n = 2, l.TrimEnd(), l)).ToArray(), "400-12345", "2004"},
                 {"LOG LOST SALE", Screen(0, 1, "400-12345L", 17, 0, "LOG LOST SALE"), "400-12345L", "0"}}
         End Get
     End Property

@@ -26,8 +26,10 @@ Public Class ViewTests
                 Assert.Equal("Acme Auto Recyclers", form.YardDetailsYardName.Text)
                 Assert.Equal("Billing" & vbCrLf & "55 Yard Rd" & vbCrLf & "Suite 4" & vbCrLf & "Columbus, OH 43004" & vbCrLf & "USA", form.BillToAddress.Text)
                 Assert.True(form.YardDetailsIsPORequired.Checked)
-                Answer("SAMPLEYARD|1")
+                Answer("SAMPLEYARD|x", "SAMPLEYARD|1")
                 [Call](form, "ShowOtherDRASARIOName_LinkClicked", form.ShowOtherDRASARIOName, Nothing)
+                Assert.Equal(2, DialogsSeen.Count)
+                Assert.Equal("1", form.YardDetailStoreNumber.Text)
                 Assert.Equal("Sample Yard Auto Parts", form.YardDetailsYardName.Text)
                 Assert.Equal("", form.ShipToAddress.Text)
             End Sub)
@@ -63,6 +65,12 @@ Public Class ViewTests
                 form.EmployeeToShow.SelectedItem = "Sam Ortiz"
                 Click(form, "LoadHistory")
                 Assert.Empty(form.HistoryListView.Items)
+                form.EmployeeID.Text = "99"
+                Lookup(form, "AlvoRo", "", "2001", "CIVIC", "ENG", "", "777")
+                form.EmployeeID.Text = "1"
+                form.EmployeeToShow.SelectedItem = "ALL"
+                Click(form, "LoadHistory")
+                Assert.Equal("", SelectRow(form.HistoryListView, form.hlvInventoryNumber, "200-00777").SubItems(form.hlvEmployeeName.Index).Text)
             End Sub)
     End Sub
 
@@ -81,6 +89,9 @@ Public Class ViewTests
                 Click(form, "emplvcmModifyEmployeeName")
                 Assert.Contains(name & " Renamed", Column(form.EmployeeListView, form.emplvEmployeeName))
                 Assert.Equal(name & " Renamed", Scalar("SELECT EmployeeName FROM Employees WHERE EmployeeName LIKE '" & name & "%'"))
+                Answer()
+                [Call](form, "EmployeeListView_ColumnClick", form.EmployeeListView, New ColumnClickEventArgs(form.emplvEmployeeName.Index))
+                Assert.Empty(DialogsSeen)
             End Sub)
     End Sub
 

@@ -41,8 +41,8 @@ Module Utilities
 
         Next
 
-        'if version is higher... use less number of seperators
-        If UBound(lServerVersion) > UBound(lUserVersion) And lServerVersion(UBound(lServerVersion)) <> 0 Then lResult = -1
+        'if the shared parts are equal, a server version with more seperators is higher when its last part is not 0
+        If lResult = 0 And UBound(lServerVersion) > UBound(lUserVersion) And lServerVersion(UBound(lServerVersion)) <> 0 Then lResult = -1
 
         ' Only a server ahead of the user gives True; equal versions give False.
         If lResult = -1 Then Return True

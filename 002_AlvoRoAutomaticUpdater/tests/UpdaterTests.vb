@@ -14,6 +14,7 @@ Public Class UpdaterTests
     <InlineData("1.2.3", "1.2.3.1", True)>
     <InlineData("1.2.3", "1.2.3.0", False)>
     <InlineData("1.2.3.1", "1.2.3", False)>
+    <InlineData("1.3", "1.2.1", False)>
     Public Sub IsVersionNewerComparesThePartsAsNumbers(ByVal userVersion As String, ByVal serverVersion As String, ByVal newer As Boolean)
         Assert.Equal(newer, IsVersionNewer(userVersion, serverVersion))
     End Sub

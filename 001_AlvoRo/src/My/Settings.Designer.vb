@@ -1,5 +1,6 @@
 '------------------------------------------------------------------------------
-' The user settings that PartLocatorMain binds and Form1_Load reads (My/Settings.settings).
+' The user settings that PartLocatorMain binds and Form1_Load reads, and the database accounts
+' that the program connects as (My/Settings.settings).
 '------------------------------------------------------------------------------
 Option Strict On
 Option Explicit On
@@ -83,6 +84,27 @@ Namespace My
             Set(ByVal value As Boolean)
                 Me("DoLocateImmideatly") = value
             End Set
+        End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(), Global.System.Configuration.DefaultSettingValueAttribute("DrasarioProgram")> _
+        Public ReadOnly Property DRASARIOUserID() As String
+            Get
+                Return CType(Me("DRASARIOUserID"), String)
+            End Get
+        End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(), Global.System.Configuration.DefaultSettingValueAttribute("<password>")> _
+        Public ReadOnly Property DRASARIOPassword() As String
+            Get
+                Return CType(Me("DRASARIOPassword"), String)
+            End Get
+        End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(), Global.System.Configuration.DefaultSettingValueAttribute("packet size=4096;user id=SUPPORT_USER;data source=support.partsvendor.example,3341;persist security info=True;initial catalog=SupportCatalog;password=SUPPORT_PASSWORD")> _
+        Public ReadOnly Property SupportConnectionString() As String
+            Get
+                Return CType(Me("SupportConnectionString"), String)
+            End Get
         End Property
     End Class
 
