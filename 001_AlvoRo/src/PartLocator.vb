@@ -79,6 +79,8 @@ Partial Public Class PartLocatorMain
                 Me.dbCN.Open()
             Catch exc As SqlException
                 MessageBox.Show(exc.Message, "Error In Database Open", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
+                GeoLookupListView.EndUpdate()
+                Cursor.Current = Cursors.Default
                 Exit Sub
             End Try
         End If
