@@ -15,8 +15,8 @@
     Private components As System.ComponentModel.IContainer
 
     Friend WithEvents OKButton As System.Windows.Forms.Button
-    Friend WithEvents TextBox1 As System.Windows.Forms.TextBox
-    Friend WithEvents TextBox2 As System.Windows.Forms.TextBox
+    Friend WithEvents ENLName As System.Windows.Forms.TextBox
+    Friend WithEvents StoreNumber As System.Windows.Forms.TextBox
     Friend WithEvents TheCancelButton As System.Windows.Forms.Button
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents Label2 As System.Windows.Forms.Label
@@ -28,8 +28,8 @@
         Dim resources As System.Resources.ResourceManager = New System.Resources.ResourceManager(GetType(ENLNameRequest))
         Me.OKButton = New System.Windows.Forms.Button
         Me.TheCancelButton = New System.Windows.Forms.Button
-        Me.TextBox1 = New System.Windows.Forms.TextBox
-        Me.TextBox2 = New System.Windows.Forms.TextBox
+        Me.ENLName = New System.Windows.Forms.TextBox
+        Me.StoreNumber = New System.Windows.Forms.TextBox
         Me.Label1 = New System.Windows.Forms.Label
         Me.Label2 = New System.Windows.Forms.Label
         Me.SuspendLayout()
@@ -52,22 +52,22 @@
         Me.TheCancelButton.TabIndex = 3
         Me.TheCancelButton.Text = "Cancel"
         '
-        'TextBox1
+        'ENLName
         '
-        Me.TextBox1.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.TextBox1.Location = New System.Drawing.Point(120, 8)
-        Me.TextBox1.MaxLength = 9
-        Me.TextBox1.Name = "TextBox1"
-        Me.TextBox1.TabIndex = 0
-        Me.TextBox1.Text = ""
+        Me.ENLName.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
+        Me.ENLName.Location = New System.Drawing.Point(120, 8)
+        Me.ENLName.MaxLength = 9
+        Me.ENLName.Name = "ENLName"
+        Me.ENLName.TabIndex = 0
+        Me.ENLName.Text = ""
         '
-        'TextBox2
+        'StoreNumber
         '
-        Me.TextBox2.Location = New System.Drawing.Point(120, 48)
-        Me.TextBox2.MaxLength = 2
-        Me.TextBox2.Name = "TextBox2"
-        Me.TextBox2.TabIndex = 1
-        Me.TextBox2.Text = "1"
+        Me.StoreNumber.Location = New System.Drawing.Point(120, 48)
+        Me.StoreNumber.MaxLength = 2
+        Me.StoreNumber.Name = "StoreNumber"
+        Me.StoreNumber.TabIndex = 1
+        Me.StoreNumber.Text = "1"
         '
         'Label1
         '
@@ -95,8 +95,8 @@
         Me.ControlBox = False
         Me.Controls.Add(Me.Label2)
         Me.Controls.Add(Me.Label1)
-        Me.Controls.Add(Me.TextBox2)
-        Me.Controls.Add(Me.TextBox1)
+        Me.Controls.Add(Me.StoreNumber)
+        Me.Controls.Add(Me.ENLName)
         Me.Controls.Add(Me.TheCancelButton)
         Me.Controls.Add(Me.OKButton)
         Me.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))

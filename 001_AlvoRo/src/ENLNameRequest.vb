@@ -1,11 +1,11 @@
 Public Class ENLNameRequest
 
     Private Sub OKButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OKButton.Click
-        ' make sure textbox2 (store number) is entered and only a number
-        If Not IsNumeric(TextBox2.Text) Then
+        ' make sure the store number is entered and only a number
+        If Not IsNumeric(StoreNumber.Text) Then
             ' store field is not numeric so clear it, set focus and keep the dialog open
-            TextBox2.Text = ""
-            TextBox2.Focus()
+            StoreNumber.Text = ""
+            StoreNumber.Focus()
             Exit Sub
         End If
         ' Only a numeric store number closes the dialog with OK.

@@ -186,14 +186,14 @@ Partial Public Class PartLocatorMain
             Exit Sub
         End If
         ' Both values are read before the dialog is disposed.
-        YardDetailENLName.Text = datENLReq.TextBox1.Text
-        YardDetailStoreNumber.Text = datENLReq.TextBox2.Text
+        YardDetailENLName.Text = datENLReq.ENLName.Text
+        YardDetailStoreNumber.Text = datENLReq.StoreNumber.Text
         datENLReq.Dispose()
         FinishLoadingENLRecord()
         datENLReq = Nothing
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles YardDetailPrintPreview.Click
+    Private Sub YardDetailPrintPreview_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles YardDetailPrintPreview.Click
         UpdateStatusBar("Loading ENL Record Report for " & YardDetailENLName.Text)
         Dim rptENLRecord As ActiveReport = New ReportENL(Me.YardDetailENLName.Text, Me.YardDetailStoreNumber.Text)
         rptENLRecord.Document.Name = "DRASARIO Parts Locator - ENL Record For: " & YardDetailENLName.Text

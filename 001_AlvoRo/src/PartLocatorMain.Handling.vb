@@ -106,7 +106,7 @@ Partial Public Class PartLocatorMain
 
     End Sub
 
-    Private Sub Form1_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
+    Private Sub PartLocatorMain_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
 
         If dbCN.State = ConnectionState.Open Then
             dbCN.Close()

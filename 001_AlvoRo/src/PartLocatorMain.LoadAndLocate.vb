@@ -10,7 +10,7 @@ Imports System.IO
 Partial Public Class PartLocatorMain
     Inherits System.Windows.Forms.Form
 
-    Private Sub Form1_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub PartLocatorMain_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         'Force Splash Screen On Top Of Everything
         SplashPanel.Top = 0

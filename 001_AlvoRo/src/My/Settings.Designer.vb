@@ -1,5 +1,5 @@
 '------------------------------------------------------------------------------
-' The user settings that PartLocatorMain binds and Form1_Load reads, and the database accounts
+' The user settings that PartLocatorMain binds and PartLocatorMain_Load reads, and the database accounts
 ' that the program connects as (My/Settings.settings).
 '------------------------------------------------------------------------------
 Option Strict On
