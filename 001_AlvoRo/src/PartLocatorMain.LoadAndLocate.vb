@@ -3,7 +3,7 @@ Option Explicit On
 Imports System.Data.SqlClient
 Imports System.Tuple
 Imports System.Convert
-Imports ActiveReports
+Imports DataDynamics.ActiveReports
 Imports System.IO
 
 

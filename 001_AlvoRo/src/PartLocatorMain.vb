@@ -3,8 +3,8 @@ Imports System.Data.SqlClient
 Imports System.Web
 Imports System.Web.Mail
 Imports System.Drawing.Printing
-Imports ActiveReports.Viewer
-Imports ActiveReports
+Imports DataDynamics.ActiveReports.Viewer
+Imports DataDynamics.ActiveReports
 ''' <summary>
 ''' This is the main class for the program
 ''' </summary>
