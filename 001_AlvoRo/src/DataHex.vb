@@ -6,7 +6,7 @@ Module DataHex
 
         returnString = ""
         For index = theStringToEncrypt.Length - 1 To 0 Step -1
-            returnString = returnString + Hex(Asc(theStringToEncrypt.Substring(index, 1))).ToString
+            returnString = returnString + Hex(Asc(theStringToEncrypt.Substring(index, 1)))
         Next index
 
         Return returnString
@@ -33,17 +33,17 @@ Module DataHex
             Case "0", "1" To "9"
                 Return Int(theChar)
             Case "A"
-                Return CInt(10)
+                Return 10
             Case "B"
-                Return CInt(11)
+                Return 11
             Case "C"
-                Return CInt(12)
+                Return 12
             Case "D"
-                Return CInt(13)
+                Return 13
             Case "E"
-                Return CInt(14)
+                Return 14
             Case "F"
-                Return CInt(15)
+                Return 15
         End Select
 
     End Function

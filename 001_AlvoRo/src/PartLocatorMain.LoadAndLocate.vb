@@ -111,7 +111,7 @@ Partial Public Class PartLocatorMain
         End If
 
         ' The file version of the running assembly is appended to the title.
-        Me.Text = Me.Text & "  v" & FileVersionInfo.GetVersionInfo(System.Reflection.Assembly.GetExecutingAssembly.Location).FileVersion.ToString
+        Me.Text = Me.Text & "  v" & FileVersionInfo.GetVersionInfo(System.Reflection.Assembly.GetExecutingAssembly.Location).FileVersion
 
         'Identify That Locate Performed Today For This Lookup Number
         If Tag = PartLookupID Then
@@ -329,13 +329,13 @@ Partial Public Class PartLocatorMain
             Else
                 ' Prices arrive in cents, e.g. "12550" becomes 125.5. An empty price is stored as
                 ' "0" instead.
-                dataset.Tables("LocateResponse").Rows(RowNumber).Item("WholesalePrice") = CDbl(dataset.Tables("LocateResponse").Rows(RowNumber).Item("WholesalePrice") / 100)
+                dataset.Tables("LocateResponse").Rows(RowNumber).Item("WholesalePrice") = dataset.Tables("LocateResponse").Rows(RowNumber).Item("WholesalePrice") / 100
             End If
 
             If dataset.Tables("LocateResponse").Rows(RowNumber).Item("RetailPrice") = "" Then
                 dataset.Tables("LocateResponse").Rows(RowNumber).Item("RetailPrice") = "0"
             Else
-                dataset.Tables("LocateResponse").Rows(RowNumber).Item("RetailPrice") = CDbl(dataset.Tables("LocateResponse").Rows(RowNumber).Item("RetailPrice") / 100)
+                dataset.Tables("LocateResponse").Rows(RowNumber).Item("RetailPrice") = dataset.Tables("LocateResponse").Rows(RowNumber).Item("RetailPrice") / 100
             End If
 
             If dataset.Tables("LocateResponse").Rows(RowNumber).Item("Mileage") = "" Then

@@ -567,7 +567,7 @@ ScreenRecognized:
     End Sub
 
     Private Sub LoadLocateData()
-        UpdateStatusBar("Loading Locate Data For Part Lookup ID: " & PartLookupID.ToString)
+        UpdateStatusBar("Loading Locate Data For Part Lookup ID: " & PartLookupID)
         Cursor.Current = Cursors.WaitCursor
         ExchangeListBox.BeginUpdate()
         ExchangeListBox.Items.Clear()
@@ -611,7 +611,7 @@ ScreenRecognized:
 
         ExchangeListBox.EndUpdate()
         Cursor.Current = Cursors.Default
-        UpdateStatusBar("Finished Loading Locate Data For Part Lookup ID: " & PartLookupID.ToString & ", Inventory Number: " & DisplayInventoryNumber.Text)
+        UpdateStatusBar("Finished Loading Locate Data For Part Lookup ID: " & PartLookupID & ", Inventory Number: " & DisplayInventoryNumber.Text)
         ExchangePerformed = True
     End Sub
 #End Region
